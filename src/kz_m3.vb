@@ -525,7 +525,7 @@ ERROR_FG:
         Dim Atapor As Long
         ' When the hard key is not recognised, the draw is refused and the form closes.
         If TESTver = False Then
-            If (Superkeyut.GalrivanDousaKey("Keyチェック") = True) Then
+            If (Superkeyut.KuziraDousaKey("Keyチェック") = True) Then
                 Atapor = MsgBox("ハードキーを認識できなくなりました。" & vbCrLf & "抽選を終了します!", MsgBoxStyle.Critical, "HardKey ERR")
                 Me.Close()
                 Exit Sub

@@ -4,6 +4,8 @@ Module kzmain
 
     Public UpFlg As Boolean
     Declare Function GetSystemMetrics Lib "user32" (ByVal nIndex As Integer) As Integer
+    Public Const SM_CXSCREEN As Integer = 0
+    Public Const SM_CYSCREEN As Integer = 1
     Declare Function ShowCursor Lib "user32" (ByVal bShow As Integer) As Integer
 
     Public DftFont As String

@@ -1,0 +1,3 @@
+Public Class Ata_hyo
+
+End Class

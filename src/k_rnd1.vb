@@ -1,0 +1,3 @@
+Public Class k_rnd1
+
+End Class

@@ -1,0 +1,3 @@
+Public Class k_tr2
+
+End Class

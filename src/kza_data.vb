@@ -1,0 +1,3 @@
+Public Class kza_data
+
+End Class

@@ -1,0 +1,3 @@
+Public Class kzb_frs
+
+End Class

@@ -1,0 +1,3 @@
+Public Class kzd403_frs
+
+End Class
