@@ -294,7 +294,7 @@ Public Class KZ_M1
             If 経過 > 1 And Iconlevel = 1 And KeyStpUse = True Then
                 Iconlevel = 2
                 UseStop = True
-                Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+                Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
             End If
 
             If SyoriNO >= 2 And Iconlevel = 2 Then
@@ -317,7 +317,7 @@ Public Class KZ_M1
         DRMACT = False
         KeySX = False
         UseStart = True
-        Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+        Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/go.ico")
 
 
         DRMACT = False
@@ -500,7 +500,7 @@ Hell:
             Next
 
             Call GAMEN_SET()
-            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/go.ico")
             Call SetAll_Click(Me)
             If DisPlayMode = True Then
                 Pos = MsgBox("ディスプレイモードで実行します！" & vbCrLf & "(自動実行)", MsgBoxStyle.Information, "情報")
@@ -522,7 +522,7 @@ Hell:
         If Zansuu <= 0 Then
             Pos = MsgBox("残り本数がありません。" & vbCrLf & "データをクリアしてください！" & vbCrLf & "ソフトを終了します。", MsgBoxStyle.Information, "終了")
             FcEnd = True
-            Me.Close()
+            CloseWhenIdle(Me)
         End If
 
 

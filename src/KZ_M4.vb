@@ -195,7 +195,7 @@ Public Class KZ_M4
             If 経過 > 1 And Iconlevel = 1 And kzmain.KeyStpUse = True Then
                 Iconlevel = 2   'アイコン切り替え
                 UseStop = True
-                Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+                Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
             End If
 
             ' Once stopping begins, stop input is turned off for the rest of the draw.
@@ -218,7 +218,7 @@ Public Class KZ_M4
         DRMACT = False
         KeySX = False
         UseStart = True
-        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/go.ico")
         DRMACT = False
         ' In display mode the idle timer is re-armed, so the next draw starts by itself.
         If kzmain.DisPlayMode = True Then
@@ -302,7 +302,7 @@ Public Class KZ_M4
 
             If kzmain.Zansuu <= 0 Then
                 MsgBox("残り本数がありません。" & vbCrLf & "データをクリアしてください！" & vbCrLf & "ソフトを終了します。", MsgBoxStyle.Information, "終了")
-                Me.Close()
+                CloseWhenIdle(Me)
             End If
 
             Randomize()
@@ -321,7 +321,7 @@ Public Class KZ_M4
             DRMACT = False
             Test_Run = False     'テスト中フラグ用RUN
 
-            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/go.ico")
 
             ' Parenting both controls to PicBack makes their positions relative to the drum area
             ' and clips them to it.
@@ -401,7 +401,7 @@ Public Class KZ_M4
         PIC1.Height = GAM_H2 * (kzmain.Kind + 2)
         PIC1.Width = GAM_W2
 
-        Dim FSX As IO.FileStream = New IO.FileStream(My.Application.Info.DirectoryPath & "\drmwork.bmp", IO.FileMode.Open)
+        Dim FSX As IO.FileStream = New IO.FileStream(My.Application.Info.DirectoryPath & "/drmwork.bmp", IO.FileMode.Open)
         PIC1.Image = Image.FromStream(FSX)
         FSX.Close()
 
@@ -639,7 +639,7 @@ ErrorHandler:
 
         TMR_SLT1.Enabled = True   'メインタイマオン
         UseStop = True
-        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
     End Sub
 
@@ -654,7 +654,7 @@ ErrorHandler:
 
         TMR_SLT2.Enabled = True
         UseStop = True
-        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
     End Sub
 
@@ -672,7 +672,7 @@ ErrorHandler:
 
         TMR_BK_TEST.Enabled = True 'タイマーオン
         UseStop = True
-        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
     End Sub
 

@@ -283,7 +283,7 @@ Public Class KZ_M5
             DataRead()
             If Zansuu <= 0 Then
                 ret = MsgBox("残り本数がありません。" & vbCrLf & "データをクリアしてください！" & vbCrLf & "ソフトを終了します。", vbInformation, "終了")
-                Me.Close()
+                CloseWhenIdle(Me)
 
             End If
             ' Int(Kind * Rnd()) lies in 0 to Kind - 1 because Rnd is below 1.
@@ -302,7 +302,7 @@ Public Class KZ_M5
 
             ' The cursor follows the input flags: go.ico while UseStart is on, stop.ico while
             ' UseStop is on, Cursors.No when neither is.
-            Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+            Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "/go.ico")
 
             'フォームに部品をマスターから設定
             PIC2.Parent = PicBack
@@ -360,7 +360,7 @@ Public Class KZ_M5
             End If
 
             ' A calibration run closes the form without drawing.
-            Me.Close()
+            CloseWhenIdle(Me)
 
         End If
 
@@ -463,11 +463,11 @@ Public Class KZ_M5
         PXC1.Height = GAM_H2
         PXC1.Width = GAM_W2 * (Kind + 2)
 
-        Dim fs1 As New System.IO.FileStream(My.Application.Info.DirectoryPath & "\drmwork.bmp", System.IO.FileMode.Open)
+        Dim fs1 As New System.IO.FileStream(My.Application.Info.DirectoryPath & "/drmwork.bmp", System.IO.FileMode.Open)
         PIC1.Image = System.Drawing.Bitmap.FromStream(fs1)
         fs1.Close()
 
-        Dim fs2 As New System.IO.FileStream(My.Application.Info.DirectoryPath & "\drmwork2.bmp", System.IO.FileMode.Open)
+        Dim fs2 As New System.IO.FileStream(My.Application.Info.DirectoryPath & "/drmwork2.bmp", System.IO.FileMode.Open)
         PXC1.Image = System.Drawing.Bitmap.FromStream(fs2)
         fs2.Close()
 
@@ -977,7 +977,7 @@ ERR1:
             If DrmActLevel >= 2 And IconLevel = 1 And KeyStpUse = True Then
                 IconLevel = 2
                 UseStop = True
-                Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+                Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
             End If
             If DrmActLevel >= 3 And IconLevel = 2 Then
@@ -1776,7 +1776,7 @@ ERR1:
         DrmActLevel = 0
         UseStart = True
 
-        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "/go.ico")
         Me.BackColor = ColorTranslator.FromWin32(C7_Win1)
         If DisPlayMode = True Then
             DISP_TM.Enabled = True
@@ -2054,7 +2054,7 @@ SETEND2:
         Dim ws2 As Long
 
         UseStop = True
-        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
         PIC2.Visible = False
         PXC1.Visible = False
@@ -2084,7 +2084,7 @@ SETEND2:
         Dim ws2 As Long
         Dim RET As Boolean
 
-        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
         PIC2.Left = 0
         PIC2.Top = 0
@@ -2114,7 +2114,7 @@ SETEND2:
         Dim ws2 As Long
         Dim RET As Boolean
 
-        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
         PIC2.Left = 0
         PIC2.Top = 0
@@ -2154,7 +2154,7 @@ SETEND2:
         TMR_BK3.Enabled = True
 
         UseStop = True
-        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
 
 
@@ -2164,7 +2164,7 @@ SETEND2:
         Dim ws2 As Long
 
         UseStop = True
-        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+        Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
         PIC1.Visible = False
         PIC2.Visible = False
@@ -2397,7 +2397,7 @@ SETEND2:
             If DrmActLevel >= 2 And IconLevel = 1 And KeyStpUse = True Then
                 IconLevel = 2
                 UseStop = True
-                Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+                Me.Cursor = New Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
 
 
             End If

@@ -92,7 +92,7 @@ RETRY:
         End If
 
         ' This is reached on success, or after trial mode is chosen.
-        key = New kmenu
+        key = kmenu
         key.ShowDialog()
 
     End Sub

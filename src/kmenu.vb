@@ -79,7 +79,7 @@ Public Class kmenu
   End Sub
   Private Sub MN801_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MN801.Click
     Dim lsPath As String
-    lsPath = My.Application.Info.DirectoryPath & "\kuzihlp5.pdf"
+    lsPath = My.Application.Info.DirectoryPath & "/kuzihlp5.pdf"
     On Error GoTo err1
     ' The empty "" is the window title for start; without it start would read the quoted path as
     ' the title.
@@ -265,7 +265,7 @@ On Error GoTo Err1
       Exit Sub
     End If
     KeisiA = "データ読込"
-    MP2 = My.Application.Info.DirectoryPath & "\KANKYOU.REC"
+    MP2 = My.Application.Info.DirectoryPath & "/KANKYOU.REC"
     ' Dir returns the file name when the file exists. UCase makes the name check ignore case. If
     ' the file is missing, defaults are written before KanriRead runs.
     If UCase(Dir(MP2, FileAttribute.Normal)) <> "KANKYOU.REC" Then

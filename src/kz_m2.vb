@@ -138,7 +138,7 @@ Public Class kz_m2
             Test_Run = False
             ' If go.ico is missing this throws, and the rest of the Try block, including hiding
             ' cells and the layout, is skipped.
-            Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+            Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/go.ico")
 
 
             ' When Kind is 16 this loop does not run.
@@ -195,7 +195,7 @@ Public Class kz_m2
             ANS2 = MsgBox("残り本数がありません。" & vbCrLf & _
                           "データをクリアしてください！" & vbCrLf & _
                           "ソフトを終了します。", vbInformation, "終了")
-            Me.Close()
+            CloseWhenIdle(Me)
         End If
 
 
@@ -548,7 +548,7 @@ reachskip3:
             If (経過 > 1) And (Iconlevel = 1) And KeyStpUse Then
                 Iconlevel = 2
                 UseStop = True
-                Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+                Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
             End If
             ' From state 2 on the result is being settled, so manual stop is withdrawn again.
             If SyoriNo >= 2 Then
@@ -573,7 +573,7 @@ reachskip3:
         KeySX = False
 
         UseStart = True
-        Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+        Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/go.ico")
 
 
         DRMACT = False

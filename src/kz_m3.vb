@@ -114,7 +114,7 @@ Public Class kz_m3
             For i = 0 To 15
                 pics1(i).Controls.Add(txts2(i))
             Next
-            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+            Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/go.ico")
 
             Randomize()
             NMX = CInt(Int(Kind * Rnd()))
@@ -172,7 +172,7 @@ Public Class kz_m3
         ' This check runs after the Try block, so it also runs when loading failed.
         If Zansuu <= 0 Then
             Atapor = MsgBox("残り本数がありません。" & vbCrLf & "データをクリアしてください！" & vbCrLf & "ソフトを終了します。", MsgBoxStyle.Information, "終了")
-            Me.Close()
+            CloseWhenIdle(Me)
         End If
 
     End Sub
@@ -664,7 +664,7 @@ ERROR_FG:
             If 経過 > 1 And Iconlevel = 1 And KeyStpUse = True Then
                 Iconlevel = 2
                 UseStop = True
-                Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\stop.ico")
+                Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/stop.ico")
             End If
             ' Once the spin is ending, stop input closes for good for this draw.
             If SyoriNo >= 2 Then
@@ -684,7 +684,7 @@ ERROR_FG:
         DRMACT = False
         KeySX = False
         UseStart = True
-        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "\go.ico")
+        Me.Cursor = New System.Windows.Forms.Cursor(My.Application.Info.DirectoryPath & "/go.ico")
         DRMACT = False
         If DisPlayMode = True Then DISP_TM.Enabled = True
 

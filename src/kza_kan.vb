@@ -9,8 +9,8 @@ Public Class kza_kan
 
 			' If go.ico or stop.ico is missing, this throws and no stored setting is shown; the
 			' labels keep "**".
-			PIC1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\go.ico")
-			PIC2.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\stop.ico")
+			PIC1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/go.ico")
+			PIC2.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/stop.ico")
    
             ' A stored value outside a track bar's range (1-60, 1-10, 1-20, 1-10) throws here and
             ' skips every setting below.

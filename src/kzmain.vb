@@ -119,7 +119,7 @@ Module kzmain
     ''' <summary>
     ''' Built once, when the module first initialises, from the program folder.
     ''' </summary>
-    Public LogFlName As String = My.Application.Info.DirectoryPath & "\kuziralog.dat"
+    Public LogFlName As String = My.Application.Info.DirectoryPath & "/kuziralog.dat"
 
     Public K_HON(15) As Long
     Public K_COL(15) As Integer
@@ -423,6 +423,20 @@ Module kzmain
 
 
     ''' <summary>
+    ''' Closes a form that ends itself in Load or Shown once the message loop is idle, as Windows ends
+    ''' such a dialog after Load. Mono closes it at once and the rest of Load then works on destroyed
+    ''' controls; Mono raises no Idle inside DoEvents.
+    ''' </summary>
+    Public Sub CloseWhenIdle(ByVal endingForm As Form)
+        Dim onIdle As EventHandler = Nothing
+        onIdle = Sub(sender As Object, e As EventArgs)
+                     RemoveHandler Application.Idle, onIdle
+                     If Not endingForm.IsDisposed Then endingForm.Close()
+                 End Sub
+        AddHandler Application.Idle, onIdle
+    End Sub
+
+    ''' <summary>
     ''' Asks before clearing CntiStp; nothing happens if it is already False.
     ''' </summary>
     Public Sub CntiChange()
@@ -456,7 +470,7 @@ Module kzmain
 
         FNO = FreeFile()
 
-        FNAM = My.Application.Info.DirectoryPath & "\KAKURITU.REC"
+        FNAM = My.Application.Info.DirectoryPath & "/KAKURITU.REC"
 
         FileClose(FNO)
 
@@ -534,7 +548,7 @@ DATAWRITE:
 
         FNO = FreeFile()
 
-        FNAM = My.Application.Info.DirectoryPath & "\KANKYOU.REC"
+        FNAM = My.Application.Info.DirectoryPath & "/KANKYOU.REC"
 
         FileClose(FNO)
 
@@ -716,7 +730,7 @@ KANRIREAD:
 
         FNO = FreeFile()
 
-        FNAM = My.Application.Info.DirectoryPath & "\KANKYOU.REC"
+        FNAM = My.Application.Info.DirectoryPath & "/KANKYOU.REC"
 
         FileClose(FNO)
 
@@ -963,7 +977,7 @@ KANRISET:
 
         FNO = FreeFile()
 
-        FNAM = My.Application.Info.DirectoryPath & "\KAKURITU.REC"
+        FNAM = My.Application.Info.DirectoryPath & "/KAKURITU.REC"
 
         FileClose(FNO)
 
@@ -1040,11 +1054,11 @@ DATAREAD:
         Col_Win_Bold = True
         Col_Win_Italic = False
         Msghyo_1 = True
-        SNDX(0) = My.Application.Info.DirectoryPath & "\start.wav"
-        SNDX(1) = My.Application.Info.DirectoryPath & "\bighit1.wav"
-        SNDX(2) = My.Application.Info.DirectoryPath & "\atari.wav"
-        SNDX(3) = My.Application.Info.DirectoryPath & "\fail.wav"
-        SNDX(4) = My.Application.Info.DirectoryPath & "\reach.wav"
+        SNDX(0) = My.Application.Info.DirectoryPath & "/start.wav"
+        SNDX(1) = My.Application.Info.DirectoryPath & "/bighit1.wav"
+        SNDX(2) = My.Application.Info.DirectoryPath & "/atari.wav"
+        SNDX(3) = My.Application.Info.DirectoryPath & "/fail.wav"
+        SNDX(4) = My.Application.Info.DirectoryPath & "/reach.wav"
         SNDX(5) = ""
         StpTime = 5
         RehTime = 4
@@ -1156,12 +1170,12 @@ DATAREAD:
         DINT5 = 3
         GmType = 6
 
-        PFNM(0) = My.Application.Info.DirectoryPath & "\sample1.bmp"
-        PFNM(1) = My.Application.Info.DirectoryPath & "\sample2.bmp"
-        PFNM(2) = My.Application.Info.DirectoryPath & "\sample3.bmp"
-        PFNM(3) = My.Application.Info.DirectoryPath & "\sample4.bmp"
-        PFNM(4) = My.Application.Info.DirectoryPath & "\sample5.bmp"
-        PFNM(5) = My.Application.Info.DirectoryPath & "\sample6.bmp"
+        PFNM(0) = My.Application.Info.DirectoryPath & "/sample1.bmp"
+        PFNM(1) = My.Application.Info.DirectoryPath & "/sample2.bmp"
+        PFNM(2) = My.Application.Info.DirectoryPath & "/sample3.bmp"
+        PFNM(3) = My.Application.Info.DirectoryPath & "/sample4.bmp"
+        PFNM(4) = My.Application.Info.DirectoryPath & "/sample5.bmp"
+        PFNM(5) = My.Application.Info.DirectoryPath & "/sample6.bmp"
         PFNM(6) = ""
         PFNM(7) = ""
         PFNM(8) = ""
@@ -1205,12 +1219,12 @@ DATAREAD:
             TrRchPER(I) = 20
         Next
 
-        PFNM2(0) = My.Application.Info.DirectoryPath & "\ww1.bmp"
-        PFNM2(1) = My.Application.Info.DirectoryPath & "\ww2.bmp"
-        PFNM2(2) = My.Application.Info.DirectoryPath & "\ww3.bmp"
-        PFNM2(3) = My.Application.Info.DirectoryPath & "\ww4.bmp"
-        PFNM2(4) = My.Application.Info.DirectoryPath & "\ww5.bmp"
-        PFNM2(5) = My.Application.Info.DirectoryPath & "\ww6.bmp"
+        PFNM2(0) = My.Application.Info.DirectoryPath & "/ww1.bmp"
+        PFNM2(1) = My.Application.Info.DirectoryPath & "/ww2.bmp"
+        PFNM2(2) = My.Application.Info.DirectoryPath & "/ww3.bmp"
+        PFNM2(3) = My.Application.Info.DirectoryPath & "/ww4.bmp"
+        PFNM2(4) = My.Application.Info.DirectoryPath & "/ww5.bmp"
+        PFNM2(5) = My.Application.Info.DirectoryPath & "/ww6.bmp"
 
         PFNM2(6) = ""
         PFNM2(7) = ""

@@ -184,7 +184,7 @@ L1:
             Dim sfname As String = ""
 
             ' The file is written beside the program and replaces any earlier drmwork.bmp.
-            sfname = My.Application.Info.DirectoryPath & "\drmwork.bmp"
+            sfname = My.Application.Info.DirectoryPath & "/drmwork.bmp"
             PICBOX.Image.Save(sfname, System.Drawing.Imaging.ImageFormat.Bmp)
 
         Catch ex As Exception
@@ -197,7 +197,7 @@ L1:
         Try
             Dim sfname As String = ""
 
-            sfname = My.Application.Info.DirectoryPath & "\drmwork2.bmp"
+            sfname = My.Application.Info.DirectoryPath & "/drmwork2.bmp"
             PICBOX2.Image.Save(sfname, System.Drawing.Imaging.ImageFormat.Bmp)
 
         Catch ex As Exception
@@ -475,7 +475,7 @@ L1:
             KanriSet()
             a = MsgBox("ドラムデータを画面解像度に合わせました。", MsgBoxStyle.Information, "設定")
         End If
-        Me.Close()
+        CloseWhenIdle(Me)
 
     End Sub
 
