@@ -82,6 +82,7 @@ Partial Class kmenu
         'MenuStrip1
         '
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MN100, Me.MN200, Me.MN300, Me.MN400, Me.MN500, Me.MN600, Me.MN700, Me.MN900, Me.MN800})
+        Me.MenuStrip1.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.Flow
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(707, 24)
