@@ -22,4 +22,40 @@ Public Class DialogTests
         Assert.Equal(CLng(ColorTranslator.ToOle(Color.FromArgb(0, 128, 0))), kzmain.BCK1(7))
     End Sub
 
+    <Fact>
+    Public Sub KzaDataSavesTheKindsAndTheGrid()
+        Using dialog As New kza_data
+            dialog.Show()
+            Assert.Equal(6D, dialog.NUD1.Value)
+            dialog.NUD1.Value = 7
+            dialog.DGV1.Rows(6).Cells(1).Value = "特賞"
+            dialog.DGV1.Rows(6).Cells(2).Value = "大当り"
+            dialog.DGV1.Rows(6).Cells(3).Value = True
+            dialog.DataSave()
+        End Using
+        kzmain.Kind = 0 : kzmain.Kcnt1(6) = "" : kzmain.Kcnt2(6) = 2
+        kzmain.KanriRead()
+        Assert.Equal(7, kzmain.Kind)
+        Assert.Equal("特賞", kzmain.Kcnt1(6))
+        Assert.Equal(0, kzmain.Kcnt2(6))
+        Assert.True(kzmain.Kcnt3(6))
+        Assert.Equal(9, kzmain.GmType)
+        Assert.False(kzmain.GamUpd3)
+        Assert.False(kzmain.Gamupd5)
+    End Sub
+
+    <Fact>
+    Public Sub KzaDataKeepsThePicturesWhenKindStays()
+        Using dialog As New kza_data
+            dialog.Show()
+            dialog.DGV1.Rows(0).Cells(1).Value = "大賞"
+            dialog.DataSave()
+        End Using
+        kzmain.KanriRead()
+        Assert.Equal("大賞", kzmain.Kcnt1(0))
+        Assert.Equal(6, kzmain.GmType)
+        Assert.True(kzmain.GamUpd3)
+        Assert.True(kzmain.Gamupd5)
+    End Sub
+
 End Class
