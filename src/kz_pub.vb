@@ -69,6 +69,7 @@ Module kz_pub
         Dim LogReach As Integer
         Dim WKT1 As Long                                   'Reach再抽選数確認用
         Call DataRead()
+        TyuNum = Honsuu - Zansuu + 1
         Call 確率Corre()
         Call 確率調整()
         StpFrsh = False

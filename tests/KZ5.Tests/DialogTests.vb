@@ -58,4 +58,36 @@ Public Class DialogTests
         Assert.True(kzmain.Gamupd5)
     End Sub
 
+    <Fact>
+    Public Sub KRnd1SavesStockAndOddsAsANewGame()
+        TestData.WriteGame(1, 2, 5, 5, 7, 10)
+        kz_pub.確率ADJ()
+        Using dialog As New k_rnd1
+            dialog.Show()
+            Assert.Equal("30", dialog.LBN1.Text)
+            dialog.DGV1.Rows(0).Cells(2).Value = "3"
+            dialog.CK1.Checked = True
+            dialog.DGV1.Rows(0).Cells(3).Value = "0.5"
+            dialog.DGV1.Rows(1).Cells(8).Value = "1"
+            dialog.DGV1.Rows(1).Cells(9).Value = "2"
+            dialog.OP2.Checked = True
+            dialog.CK4.Checked = True
+            dialog.NUD1.Value = 4 : dialog.NUD2.Value = 6
+            dialog.DataSave()
+        End Using
+        kzmain.Honsuu = 0 : kzmain.KAK1(0) = 0 : kzmain.KAK_P3(1) = 0
+        kzmain.DataRead()
+        Assert.Equal(32L, kzmain.Honsuu)
+        Assert.Equal(32L, kzmain.Zansuu)
+        Assert.Equal(3L, kzmain.KAK1(0))
+        Assert.Equal(1, kzmain.Kakhen1)
+        Assert.Equal(0.5F, kzmain.KAK4(0))
+        Assert.Equal(1.0F, kzmain.KAK_P3(1))
+        Assert.Equal(2L, kzmain.ATA_P3(1))
+        Assert.Equal(2, kzmain.SpKakType)
+        Assert.Equal(1, kzmain.KaKuse4)
+        Assert.Equal(4L, kzmain.STHon1)
+        Assert.Equal(6L, kzmain.ETHon1)
+    End Sub
+
 End Class

@@ -55,4 +55,47 @@ Public Class DrawTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub TimeWindowUsesItsTable()
+        TestData.WriteGame(5, 5, 5, 5)
+        kzmain.SpKakType = 1 : kzmain.KaKuse2 = 1
+        kzmain.STime1 = "00:00:00" : kzmain.ETime1 = "23:59:59"
+        kzmain.KAK_P1(2) = 1 : kzmain.ATA_P1(2) = 5
+        kzmain.DataSet()
+        For i As Integer = 1 To 3
+            kz_pub.確率ADJ()
+            Assert.Equal(2, kz_pub.SDX)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DrawNumberRangeUsesItsTableOnlyInside()
+        TestData.WriteGame(5, 5, 5, 5)
+        kzmain.SpKakType = 2 : kzmain.KaKuse4 = 1
+        kzmain.STHon1 = 2 : kzmain.ETHon1 = 3
+        kzmain.KAK_P3(1) = 1 : kzmain.ATA_P3(1) = 5
+        kzmain.DataSet()
+        Dim drawn As New List(Of Integer)
+        For i As Integer = 1 To 8
+            kz_pub.確率ADJ()
+            drawn.Add(kz_pub.SDX)
+        Next
+        Assert.Equal(1, drawn(1))
+        Assert.Equal(1, drawn(2))
+        Assert.True(drawn.Where(Function(kind) kind = 1).Count() < 8)
+    End Sub
+
+    <Fact>
+    Public Sub AtaCapStopsTheTableGivingTheKind()
+        TestData.WriteGame(5, 5, 5, 5)
+        kzmain.SpKakType = 2 : kzmain.KaKuse4 = 1
+        kzmain.STHon1 = 1 : kzmain.ETHon1 = 2
+        kzmain.KAK_P3(0) = 1 : kzmain.ATA_P3(0) = 1
+        kzmain.DataSet()
+        kz_pub.確率ADJ()
+        Assert.Equal(0, kz_pub.SDX)
+        kz_pub.確率ADJ()
+        Assert.Equal(3, kz_pub.SDX)
+    End Sub
+
 End Class
