@@ -90,4 +90,21 @@ Public Class DialogTests
         Assert.Equal(6L, kzmain.ETHon1)
     End Sub
 
+    <Fact>
+    Public Sub AtaHyoShowsTheGameAfterADraw()
+        TestData.WriteGame(1, 2, 5, 5, 7, 10)
+        kz_pub.確率ADJ()
+        Using dialog As New Ata_hyo
+            dialog.Show()
+            Assert.Equal(6, dialog.DGV1.Rows.Count)
+            Dim row As DataGridViewRow = dialog.DGV1.Rows(kz_pub.SDX)
+            Assert.Equal(kzmain.Kcnt1(kz_pub.SDX), row.Cells(0).Value)
+            Assert.Equal(1L, row.Cells(2).Value)
+            Assert.Equal(kzmain.KAK1(kz_pub.SDX) - 1, row.Cells(3).Value)
+            Assert.Equal("30", dialog.LBN1.Text)
+            Assert.Equal("1", dialog.LBN2.Text)
+            Assert.Equal("29", dialog.LBN3.Text)
+        End Using
+    End Sub
+
 End Class
