@@ -107,4 +107,18 @@ Public Class DialogTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub KzaSndSavesTheSoundFiles()
+        Using dialog As New kza_snd
+            dialog.Show()
+            Assert.Equal("atari.wav", dialog.TX3.Text)
+            dialog.TX3.Text = "/tmp/other.wav"
+            dialog.DataSave()
+        End Using
+        kzmain.SNDX(2) = ""
+        kzmain.KanriRead()
+        Assert.Equal("/tmp/other.wav", kzmain.SNDX(2))
+        Assert.Equal("start.wav", kzmain.SNDX(0))
+    End Sub
+
 End Class
