@@ -381,10 +381,8 @@ Public Class KZ_M4
         Me.BackColor = System.Drawing.ColorTranslator.FromWin32(kzmain.Col_Win1)
         PicBack.BackColor = System.Drawing.ColorTranslator.FromWin32(kzmain.Col_Win1)
         '全体の大きさ
-        PicBack.Width = kzmain.DrmHLKei * kzmain.DrmSizePt * Int(kzmain.GAM_W / 100)
-        ' For example, GAM_W = 1920, GAM_H = 1080, DrmSizePt = 50 and DrmHLKei = 2 give a width of
-        ' 2*50*19 = 1900 and a height of 50*10 = 500.
-        PicBack.Height = Int(kzmain.DrmSizePt * Math.Truncate(kzmain.GAM_H / 100))
+        PicBack.Width = Int(kzmain.DrmHLKei * kzmain.DrmSizePt * kzmain.GAM_W / 100)
+        PicBack.Height = Int(kzmain.DrmSizePt * kzmain.GAM_H / 100)
         '全体の左上に表示する位置
         PicBack.Left = kzmain.DrmItchX
         PicBack.Top = kzmain.DrmItchY

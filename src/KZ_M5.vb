@@ -289,9 +289,9 @@ Public Class KZ_M5
             ' Int(Kind * Rnd()) lies in 0 to Kind - 1 because Rnd is below 1.
             Randomize()
             NMX = Int(Kind * Rnd())
-            ' The timer interval is in milliseconds, so DINT9 counts tens of milliseconds; 50
+            ' The timer interval is in milliseconds, so DINT10 counts tens of milliseconds; 50
             ' gives 500 ms per toggle.
-            TMR_BK3.Interval = DINT9 * 10
+            TMR_BK3.Interval = DINT10 * 10
 
             Randomize()
             NMX = Int(Kind * Rnd())

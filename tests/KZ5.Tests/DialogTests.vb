@@ -121,4 +121,21 @@ Public Class DialogTests
         Assert.Equal("start.wav", kzmain.SNDX(0))
     End Sub
 
+    <Fact>
+    Public Sub KzD403FrsSavesTheDrumSpeeds()
+        Using dialog As New kzd403_frs
+            dialog.Show()
+            Assert.Equal(20, dialog.TR1.Value)
+            dialog.TR1.Value = 7
+            dialog.TR2.Value = 3
+            dialog.TR9.Value = 15
+            dialog.DataSave()
+        End Using
+        kzmain.GInt4 = 0 : kzmain.GReach4 = 0 : kzmain.DINT9 = 0
+        kzmain.KanriRead()
+        Assert.Equal(7, kzmain.GInt4)
+        Assert.Equal(3, kzmain.GReach4)
+        Assert.Equal(15, kzmain.DINT9)
+    End Sub
+
 End Class
