@@ -138,4 +138,24 @@ Public Class DialogTests
         Assert.Equal(15, kzmain.DINT9)
     End Sub
 
+    <Fact>
+    Public Sub KTr2TrialsLeaveTheGameAndAddUp()
+        TestData.WriteGame(1, 2, 5, 5, 7, 10)
+        Dim before As Byte() = File.ReadAllBytes(TestData.ProgramFile("KAKURITU.REC"))
+        Using dialog As New k_tr2
+            dialog.Show()
+            dialog.NUD1.Value = 200
+            dialog.TryRun()
+            Dim total As Long = 0
+            For Each row As DataGridViewRow In dialog.DGV1.Rows
+                total += CLng(row.Cells(1).Value)
+            Next
+            Assert.Equal(6, dialog.DGV1.Rows.Count)
+            Assert.Equal(200L, total)
+        End Using
+        Assert.Equal(before, File.ReadAllBytes(TestData.ProgramFile("KAKURITU.REC")))
+        Assert.False(kzmain.DisPlayMode)
+        Assert.False(kzmain.TstTryFlg)
+    End Sub
+
 End Class
