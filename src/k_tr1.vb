@@ -43,10 +43,8 @@ Public Class k_tr1
     '*　CSV出力ボタン押下時
     '******************************************************************************
     Private Sub CmdCsv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCsv.Click
-        Dim FileNum3 As Integer: FileNum3 = FreeFile()
 
         Try
-            Dim I As Long
             Dim SfNM As String
 
             Dim RetVal As Long = MsgBox("CSVファイルに出力しますか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
@@ -75,20 +73,29 @@ Public Class k_tr1
             End If
 
             'CSVファイル作成処理
-            FileClose(FileNum3)
-            FileOpen(FileNum3, SfNM, OpenMode.Output)
-            ' Rows come from SDATA, not from List1, so the export holds only what LogFileRead
-            ' stored.
-            For I = 1 To Honsuu
-                WriteLine(FileNum3, SDATA(I, 1), SDATA(I, 2), SDATA(I, 3), SDATA(I, 4), SDATA(I, 5), SDATA(I, 6))
-            Next
-
-            FileClose(FileNum3)
+            CsvWrite(SfNM)
             RetVal = MsgBox("作成しました!", MsgBoxStyle.Information, "結果")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "CSV出力エラー")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the DataMax records that LogFileRead stored, one CSV row each.
+    ''' </summary>
+    Friend Sub CsvWrite(ByVal SfNM As String)
+        Dim FileNum3 As Integer: FileNum3 = FreeFile()
+        Dim I As Long
+        FileClose(FileNum3)
+        FileOpen(FileNum3, SfNM, OpenMode.Output)
+        ' Rows come from SDATA, not from List1, so the export holds only what LogFileRead
+        ' stored.
+        For I = 1 To DataMax
+            WriteLine(FileNum3, SDATA(I, 1), SDATA(I, 2), SDATA(I, 3), SDATA(I, 4), SDATA(I, 5), SDATA(I, 6))
+        Next
+
+        FileClose(FileNum3)
     End Sub
 
     '******************************************************************************
@@ -146,6 +153,7 @@ Public Class k_tr1
                 List1.Items.Add(DataX)
             Next
 
+            DataMax = Math.Min(ReadCNT, 9999)
             FileClose(NUM5)
             '終了
         Catch ex As Exception
