@@ -52,7 +52,7 @@ Public Class k_tr4
 
         If GW < 350 Or GH < 100 Then
             MsgBox("設定した画像が小さすぎます。", MsgBoxStyle.Exclamation, "制限")
-            OPA1.Checked = True
+            OPA2.Checked = True
             UpGamUse = False
         End If
 
@@ -150,7 +150,7 @@ Public Class k_tr4
             If UpGamUse = True Then
                 OPA1.Checked = True
                 PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(UpGamFnm))
-                PICT_CAL2()
+                PICT_CAL1()
             Else
                 OPA2.Checked = True
             End If

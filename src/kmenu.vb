@@ -375,6 +375,23 @@ Resume Err0
   End Sub
 
   ''' <summary>
+  ''' The draw that 起動選択 (KidouMode 1 to 5) starts directly; Nothing for the menu.
+  ''' </summary>
+  Friend Function DirectItem() As ToolStripMenuItem
+    Dim Direct() As ToolStripMenuItem = {MN101, MN102, MN103, MN104, MN105}
+    If KidouMode >= 1 And KidouMode <= 5 Then Return Direct(KidouMode - 1)
+    Return Nothing
+  End Function
+
+  ''' <summary>
+  ''' Once the settings are loaded, a direct start opens its draw through the menu item; closing
+  ''' the draw leaves the menu.
+  ''' </summary>
+  Private Sub kmenu_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    If DirectItem() IsNot Nothing Then DirectItem().PerformClick()
+  End Sub
+
+  ''' <summary>
   ''' The picture covers the form when it is shown, so it needs its own copy of the Shift+left-click
   ''' unlock path.
   ''' </summary>

@@ -23,6 +23,7 @@ Friend Module TestData
         kzmain.GamUpd3 = True : kzmain.Gamupd5 = True
         kzmain.DisPlayMode = False : kzmain.DisPlayModeDataFlg = False
         kzmain.LogUse = False : kzmain.KidouMode = 0
+        kzmain.UpGamUse = False : kzmain.UpGamFnm = "" : kzmain.BackGamUse = False : kzmain.BackGamFnm = ""
         kzmain.TstTryFlg = False : kzmain.LastAt = False
         kzmain.KanriSet()
     End Sub
@@ -43,6 +44,31 @@ Friend Module TestData
 
     Function ProgramFile(ByVal name As String) As String
         Return Path.Combine(My.Application.Info.DirectoryPath, name)
+    End Function
+
+    ''' <summary>Runs action, pressing OK on every message box that it opens.</summary>
+    Sub AnswerMessageBoxes(ByVal action As Action)
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        If box.GetType().Name.Contains("MessageBox") Then box.Close()
+                                    Next
+                                End Sub
+        answer.Start()
+        Try
+            action()
+        Finally
+            answer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>A plain picture of the given size in the program folder.</summary>
+    Function Picture(ByVal name As String, ByVal width As Integer, ByVal height As Integer) As String
+        Dim file As String = ProgramFile(name)
+        Using bmp As New Bitmap(width, height)
+            bmp.Save(file, Imaging.ImageFormat.Bmp)
+        End Using
+        Return file
     End Function
 
 End Module
