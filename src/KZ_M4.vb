@@ -155,9 +155,9 @@ Public Class KZ_M4
 
                 LB1.Text = kzmain.Kcnt1(kz_pub.SDX)
                 If kzmain.C7_Win_Bold = True Then
-                    LB1.Font = New Font(kzmain.BF_Name(0), PreFTSIZE(kz_pub.SDX), FontStyle.Bold)
+                    LB1.Font = New Font(kzmain.C7_Win_Name, PreFTSIZE(kz_pub.SDX), FontStyle.Bold)
                 Else
-                    LB1.Font = New Font(kzmain.BF_Name(0), PreFTSIZE(kz_pub.SDX), FontStyle.Regular)
+                    LB1.Font = New Font(kzmain.C7_Win_Name, PreFTSIZE(kz_pub.SDX), FontStyle.Regular)
                 End If
                 kuziuty.SndSTP()
                 kuziuty.SndGO(kzmain.Kcnt2(kz_pub.SDX) + 1)
@@ -663,9 +663,9 @@ ErrorHandler:
         LB1.Text = kzmain.Kcnt1(0)
 
         If kzmain.C7_Win_Bold = True Then
-            LB1.Font = New Font(kzmain.BF_Name(0), PreFTSIZE(0), FontStyle.Bold)
+            LB1.Font = New Font(kzmain.C7_Win_Name, PreFTSIZE(0), FontStyle.Bold)
         Else
-            LB1.Font = New Font(kzmain.BF_Name(0), PreFTSIZE(0), FontStyle.Regular)
+            LB1.Font = New Font(kzmain.C7_Win_Name, PreFTSIZE(0), FontStyle.Regular)
         End If
 
         TMR_BK_TEST.Enabled = True 'タイマーオン
