@@ -414,16 +414,16 @@ Hell:
     Private Sub KZ_M1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim ddd As Long
         If e.KeyCode = Keys.Escape Then
-            ' Escape during a draw asks first; FcEnd makes the spin loop close the form on its
-            ' next pass.
+            ' Escape during a draw asks first; FcEnd ends the spin loop on its next pass, and the
+            ' form closes once the draw has returned.
             If DRMACT = True Then
                 ddd = MsgBox("強制終了しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "確認")
                 If ddd = vbYes Then
                     FcEnd = True
-                    Me.Close()
+                    CloseWhenIdle(Me)
                 End If
             Else
-                Me.Close()
+                CloseWhenIdle(Me)
             End If
         ElseIf UseStop = True And KeyStpUse = True And e.KeyCode = Keys.Return Then
             KeySX = True

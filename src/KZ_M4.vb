@@ -250,11 +250,11 @@ Public Class KZ_M4
                     ' FcEnd makes the MAINROLL loop close the form and exit after its current
                     ' DoEvents returns.
                     FcEnd = True
-                    Me.Close()
+                    CloseWhenIdle(Me)
                     Exit Sub
                 End If
             Else
-                Me.Close()
+                CloseWhenIdle(Me)
                 Exit Sub
             End If
         End If

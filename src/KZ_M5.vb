@@ -152,7 +152,7 @@ Public Class KZ_M5
         ' On a test screen any click ends it, and this comes before every other branch.
         If GamSpTst = True Then
             FcEnd = True
-            Me.Close()
+            CloseWhenIdle(Me)
             Exit Sub
         End If
         ' AtaTxt swallows exactly one click and is then cleared.
@@ -210,7 +210,7 @@ Public Class KZ_M5
         ' Any key ends a test screen, ahead of the Escape and Enter handling.
         If GamSpTst = True Then
             FcEnd = True
-            Me.Close()
+            CloseWhenIdle(Me)
             Exit Sub
         End If
         If AtaTxt = True Then
@@ -224,12 +224,12 @@ Public Class KZ_M5
                 ret = MsgBox("強制終了しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "確認")
                 If ret = vbYes Then
                     FcEnd = True
-                    Me.Close()
+                    CloseWhenIdle(Me)
                     Exit Sub
                 End If
 
             Else
-                Me.Close()
+                CloseWhenIdle(Me)
                 Exit Sub
             End If
 
@@ -2203,7 +2203,7 @@ SETEND2:
         Dim sngYt As Single = ptMouse.Y
         If GamSpTst = True Then
             FcEnd = True
-            Me.Close()
+            CloseWhenIdle(Me)
             Exit Sub
         End If
         If AtaTxt = True Then

@@ -46,11 +46,11 @@ Public Class kz_m2
                 ANS = MsgBox("強制終了しますか？", vbYesNo + vbCritical + vbQuestion, "確認")
                 If ANS = vbYes Then
                     FcEnd = True
-                    Me.Close()
+                    CloseWhenIdle(Me)
                     Exit Sub
                 End If
             Else
-                Me.Close()
+                CloseWhenIdle(Me)
                 Exit Sub
             End If
 

@@ -57,11 +57,11 @@ Public Class kz_m3
                 Dim key As Long = MsgBox("強制終了しますか？", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo, "確認")
                 If key = vbYes Then
                     FcEnd = True
-                    Me.Close()
+                    CloseWhenIdle(Me)
                     Exit Sub
                 End If
             Else
-                Me.Close()
+                CloseWhenIdle(Me)
                 Exit Sub
             End If
         End If

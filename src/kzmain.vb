@@ -423,13 +423,16 @@ Module kzmain
 
 
     ''' <summary>
-    ''' Closes a form that ends itself in Load or Shown once the message loop is idle, as Windows ends
-    ''' such a dialog after Load. Mono closes it at once and the rest of Load then works on destroyed
-    ''' controls; Mono raises no Idle inside DoEvents.
+    ''' Closes a form that ends itself from its own code (Load, Shown, a key or a click during a
+    ''' draw) once that code has returned and the form's message loop is idle, as Windows ends such
+    ''' a dialog. Mono closes it at once and the code still running then works on destroyed
+    ''' controls. Mono also raises Idle inside DoEvents and message boxes, so the close waits while
+    ''' any of the form's own methods is still on the stack.
     ''' </summary>
     Public Sub CloseWhenIdle(ByVal endingForm As Form)
         Dim onIdle As EventHandler = Nothing
         onIdle = Sub(sender As Object, e As EventArgs)
+                     If New StackTrace().GetFrames().Any(Function(f) f.GetMethod()?.DeclaringType Is endingForm.GetType()) Then Exit Sub
                      RemoveHandler Application.Idle, onIdle
                      If Not endingForm.IsDisposed Then endingForm.Close()
                  End Sub
