@@ -65,21 +65,27 @@ ErrEnd:
 
     ''' <summary>
     ''' Takes the kinds shown and writes them to KANKYOU.REC. The grid of draws 2 and 3 becomes the
-    ''' smallest that holds every kind, and a new number of kinds marks the pictures of draws 3 to 5
-    ''' for registering again.
+    ''' smallest that holds every kind. A new number of kinds marks the pictures of draws 3 to 5
+    ''' for registering again and starts a new game over the kinds now in use, as 本数/確率 saves
+    ''' it. A sound cell left blank keeps the kind's sound.
     ''' </summary>
     Friend Sub DataSave()
-        Dim I As Integer
+        Dim I As Integer, Snd As Integer
         DGV1.EndEdit()
         If Kind <> NUD1.Value Then
             GamUpd3 = False
             Gamupd5 = False
+            Call DataRead()
+            Kind = NUD1.Value
+            Call CL_KEISAN_SOK() ''' 自動計算
+            Call DataSet()
         End If
         Kind = NUD1.Value
         For I = 0 To 15
             With DGV1.Rows(I)
                 Kcnt1(I) = CStr(.Cells(1).Value & "")
-                Kcnt2(I) = CType(DGV1.Columns(2), DataGridViewComboBoxColumn).Items.IndexOf(.Cells(2).Value)
+                Snd = CType(DGV1.Columns(2), DataGridViewComboBoxColumn).Items.IndexOf(.Cells(2).Value)
+                If Snd >= 0 Then Kcnt2(I) = Snd
                 Kcnt3(I) = CBool(.Cells(3).Value)
                 Kcnt4(I) = CBool(.Cells(4).Value)
             End With

@@ -24,24 +24,32 @@ Public Class DialogTests
 
     <Fact>
     Public Sub KzaDataSavesTheKindsAndTheGrid()
+        TestData.WriteGame(1, 2, 5, 5, 7, 10)
+        kz_pub.確率ADJ()
         Using dialog As New kza_data
             dialog.Show()
             Assert.Equal(6D, dialog.NUD1.Value)
-            dialog.NUD1.Value = 7
-            dialog.DGV1.Rows(6).Cells(1).Value = "特賞"
-            dialog.DGV1.Rows(6).Cells(2).Value = "大当り"
-            dialog.DGV1.Rows(6).Cells(3).Value = True
+            dialog.NUD1.Value = 2
+            dialog.DGV1.Rows(1).Cells(1).Value = "特賞"
+            dialog.DGV1.Rows(1).Cells(2).Value = "大当り"
+            dialog.DGV1.Rows(1).Cells(3).Value = True
+            dialog.DGV1.Rows(0).Cells(2).Value = Nothing
             dialog.DataSave()
         End Using
-        kzmain.Kind = 0 : kzmain.Kcnt1(6) = "" : kzmain.Kcnt2(6) = 2
+        kzmain.Kind = 0 : kzmain.Kcnt1(1) = "" : kzmain.Kcnt2(1) = 2
         kzmain.KanriRead()
-        Assert.Equal(7, kzmain.Kind)
-        Assert.Equal("特賞", kzmain.Kcnt1(6))
-        Assert.Equal(0, kzmain.Kcnt2(6))
-        Assert.True(kzmain.Kcnt3(6))
-        Assert.Equal(9, kzmain.GmType)
+        Assert.Equal(2, kzmain.Kind)
+        Assert.Equal("特賞", kzmain.Kcnt1(1))
+        Assert.Equal(0, kzmain.Kcnt2(1))
+        Assert.Equal(1, kzmain.Kcnt2(0))
+        Assert.True(kzmain.Kcnt3(1))
+        Assert.Equal(4, kzmain.GmType)
         Assert.False(kzmain.GamUpd3)
         Assert.False(kzmain.Gamupd5)
+        kzmain.DataRead()
+        Assert.Equal(3L, kzmain.Honsuu)
+        Assert.Equal(3L, kzmain.Zansuu)
+        Assert.Equal(0L, kzmain.KAK2.Sum())
     End Sub
 
     <Fact>
