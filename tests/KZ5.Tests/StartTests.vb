@@ -1,4 +1,4 @@
-''' <summary>The start: the menu and the other forms with designer resources are created.</summary>
+''' <summary>The start: the menu and the other forms with designer resources are created, and the game shipped beside them.</summary>
 Public Class StartTests
 
     <Fact>
@@ -14,6 +14,16 @@ Public Class StartTests
         Using action As New kza_kan
             Assert.NotNull(action.PIC2.Image)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShippedGameIsTheOneTheFirstInstallWrites()
+        TestData.WriteSettings()
+        TestData.AnswerMessageBoxes(Sub() kzmain.DataInit())
+        kzmain.CL_KEISAN_SOK()
+        kzmain.DataSet()
+        Dim shipped As String = Path.Combine(My.Application.Info.DirectoryPath, "../../../../../src/assets/KAKURITU.REC")
+        Assert.Equal(File.ReadAllText(shipped), File.ReadAllText(TestData.ProgramFile("KAKURITU.REC")))
     End Sub
 
 End Class
