@@ -414,8 +414,8 @@ Hell:
     Private Sub KZ_M1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim ddd As Long
         If e.KeyCode = Keys.Escape Then
-            ' Escape during a draw asks first; FcEnd ends the spin loop on its next pass, and the
-            ' form closes once the draw has returned.
+            ' Escape during a draw asks first; FcEnd makes the spin loop close the form on its
+            ' next pass.
             If DRMACT = True Then
                 ddd = MsgBox("強制終了しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "確認")
                 If ddd = vbYes Then

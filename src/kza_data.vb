@@ -80,7 +80,6 @@ ErrEnd:
             Call CL_KEISAN_SOK() ''' 自動計算
             Call DataSet()
         End If
-        Kind = NUD1.Value
         For I = 0 To 15
             With DGV1.Rows(I)
                 Kcnt1(I) = CStr(.Cells(1).Value & "")
