@@ -201,6 +201,7 @@ Public Class KZ_M1
 
     Private Sub MAINROLL()
         SyoriNO = 1
+        USETIME = 0
         開始 = timeGetTime()
         TMR_BK1.Enabled = True
         TMR_SLT1.Enabled = True

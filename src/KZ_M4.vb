@@ -103,6 +103,7 @@ Public Class KZ_M4
     Private Sub MAINROLL()
 
         SyoriNo = 1  '回転中
+        USETIME = 0
         開始 = kuzisys.timeGetTime()
         TMR_SLT1.Enabled = True
 

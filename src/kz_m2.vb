@@ -463,6 +463,7 @@ Public Class kz_m2
         Dim MGX As Boolean
 
         SyoriNo = 1
+        USETIME = 0
         開始 = timeGetTime()          '抽選動作繰り返し制御タイマー起動
 
         TMR_SLT1.Enabled = True

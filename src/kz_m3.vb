@@ -588,6 +588,7 @@ ERROR_FG:
         ' timer ticks.
         Dim Pls As Long
         SyoriNo = 1
+        USETIME = 0
         開始 = timeGetTime
         TMR_SLT1.Enabled = True
         Call SndGO(0)
