@@ -1354,8 +1354,8 @@ DATAREAD:
             KAK4(I) = 0
         Next
 
-        Honsuu = 79
-        Zansuu = 79
+        Honsuu = 30
+        Zansuu = 30
 
         Kakhen1 = 0
         Kakhen2 = 0
