@@ -72,10 +72,10 @@ On Error GoTo L0
         Dim result As Long = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
         Select Case result
             Case vbYes
-                CzSgy = 0
+                CzSgy = 2
                 k_tr7_p1.ShowDialog()
-                ' CzSgy is cleared above, so only a nonzero value left by the password dialog
-                ' counts as a cancel, and then nothing is stored.
+                ' CzSgy starts as a cancel, so only the 0 that OK leaves in the password dialog
+                ' stores anything; closing that dialog any other way stores nothing.
                 If CzSgy <> 0 Then
                     result = MsgBox("キャンセルされました！", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "パスワード設定")
                     GoTo L1

@@ -46,12 +46,13 @@ Friend Module TestData
         Return Path.Combine(My.Application.Info.DirectoryPath, name)
     End Function
 
-    ''' <summary>Runs action, pressing OK on every message box that it opens.</summary>
-    Sub AnswerMessageBoxes(ByVal action As Action)
+    ''' <summary>Runs action, closing every message box that it opens, or pressing its first button (OK, Yes).</summary>
+    Sub AnswerMessageBoxes(ByVal action As Action, Optional ByVal pressFirst As Boolean = False)
         Dim answer As New Timer With {.Interval = 200}
         AddHandler answer.Tick, Sub()
                                     For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                        If box.GetType().Name.Contains("MessageBox") Then box.Close()
+                                        If Not box.GetType().Name.Contains("MessageBox") Then Continue For
+                                        If pressFirst Then box.Controls.OfType(Of Button)().First().PerformClick() Else box.Close()
                                     Next
                                 End Sub
         answer.Start()

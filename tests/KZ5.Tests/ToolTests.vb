@@ -1,4 +1,4 @@
-''' <summary>The start choice of the menu and the rules of 背景 (k_tr4).</summary>
+''' <summary>The start choice of the menu, the rules of 背景 (k_tr4) and of カスタマイズ (k_tr7).</summary>
 Public Class ToolTests
 
     Public Sub New()
@@ -39,6 +39,26 @@ Public Class ToolTests
             Assert.Contains("400×120", dialog.LL1.Text)
             Assert.True(dialog.OPB2.Checked)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomisingClosedAtThePasswordStoresNothing()
+        kzmain.CzMode = False
+        kzmain.KanriSet()
+        Dim closeBox As New Timer With {.Interval = 300}
+        AddHandler closeBox.Tick, Sub()
+                                      For Each password As Form In Application.OpenForms.OfType(Of k_tr7_p1)().ToList()
+                                          password.Close()
+                                      Next
+                                  End Sub
+        closeBox.Start()
+        Using dialog As New k_tr7
+            dialog.Show()
+            TestData.AnswerMessageBoxes(Sub() dialog.BT3.PerformClick(), pressFirst:=True)
+        End Using
+        closeBox.Dispose()
+        kzmain.KanriRead()
+        Assert.False(kzmain.CzMode)
     End Sub
 
 End Class
