@@ -11,7 +11,7 @@ Module kuzisys
     Public DemID As String
     Public IDST As String
 
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Public Declare Function timeGetTime Lib "winmm.dll" () As UInteger
     Public nStart As Long
     Public nEnd As Long
 
@@ -26,7 +26,9 @@ Module kuzisys
         Do
             nEnd = timeGetTime
 
-            If CDbl(nEnd) - CDbl(nStart) > NM Then
+            ' The count is 32-bit and wraps to 0 after about 49.7 days, so the difference is taken
+            ' modulo 2^32.
+            If ((nEnd - nStart) And &HFFFFFFFFL) > NM Then
                 TMwaitMM = True
                 Exit Do
             End If

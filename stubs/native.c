@@ -1,7 +1,7 @@
 /* Stand-in for the two Windows DLL functions KZ5 declares (user32 GetSystemMetrics and winmm
  * timeGetTime). Built into libuser32.so and libwinmm.so beside KZ5.exe, where Mono finds them.
  * GetSystemMetrics answers 0 and 1 with the X display's width and height (0 without a display);
- * timeGetTime gives milliseconds from a monotonic clock. */
+ * timeGetTime gives milliseconds from a monotonic clock, as a 32-bit count that wraps. */
 #include <dlfcn.h>
 #include <stdint.h>
 #include <time.h>
@@ -34,9 +34,9 @@ int GetSystemMetrics(int index)
     return size;
 }
 
-int64_t timeGetTime(void)
+uint32_t timeGetTime(void)
 {
     struct timespec now;
     clock_gettime(CLOCK_MONOTONIC, &now);
-    return (int64_t)(now.tv_sec * 1000LL + now.tv_nsec / 1000000);
+    return (uint32_t)(now.tv_sec * 1000LL + now.tv_nsec / 1000000);
 }
