@@ -1044,12 +1044,17 @@ DATAREAD:
 
     ''' <summary>
     ''' Resets every setting kept in KANKYOU.REC and saves it, then walks the user through the drum
-    ''' image and roll speed dialogs. KanriRead and KanriSet also run this when they fail.
+    ''' image and roll speed dialogs. KanriRead and KanriSet also run this when they fail. Where they
+    ''' fail inside it (a folder that cannot be written), it is not started again: that would never
+    ''' end.
     ''' </summary>
     Public Sub KanriInit()
 
         Dim ans As Long
         Dim I As Integer
+        Static Running As Boolean
+        If Running = True Then Exit Sub
+        Running = True
 
         Col_Win1 = QBColor(0) '黒
         Col_Win2 = QBColor(15) '白
@@ -1304,6 +1309,7 @@ DATAREAD:
 
 
         ans = MsgBox("環境設定データを初期設定にしました！", MsgBoxStyle.Information, "環境設定の初期化")
+        Running = False
 
     End Sub
 
