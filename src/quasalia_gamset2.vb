@@ -93,6 +93,7 @@ Public Class quasalia_gamset2
         LB12.Text = "ファイルサイズ : " & Format(FileLen(kzmain.PFNM2(Gindex)), "#,###") & " Byte"
 
         '      表示画像サイズ
+        If PIC99.Image IsNot Nothing Then PIC99.Image.Dispose()
         PIC99.Image = System.Drawing.Image.FromFile(kzmain.PFNM2(Gindex))
         LB13.Text = "横 : " & PIC99.Width & " dot"
         LB14.Text = "縦 : " & PIC99.Height & " dot"
@@ -122,10 +123,12 @@ Public Class quasalia_gamset2
 
             End With
             If fl1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                ' The slot's file name is replaced only once its picture has loaded, so a file that
+                ' is no picture leaves the slot as it was.
+                Using img As System.Drawing.Image = System.Drawing.Image.FromFile(fl1.FileName)
+                    PicBk(Gindex).Image = New System.Drawing.Bitmap(img)
+                End Using
                 kzmain.PFNM2(Gindex) = fl1.FileName
-                ' The slot's file name is replaced before the picture is loaded. If loading fails,
-                ' PFNM2 already holds the new name while Gexists keeps its old value.
-                PicBk(Gindex).Image = New System.Drawing.Bitmap(System.Drawing.Image.FromFile(kzmain.PFNM2(Gindex)))
                 Gexists(Gindex) = True
             End If
             Application.DoEvents()
@@ -145,8 +148,8 @@ Public Class quasalia_gamset2
         a = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
         If a <> MsgBoxResult.Yes Then Exit Sub
 
-        ' The builders only ever set PUT_CANCEL to True, so it must be cleared before each save
-        ' attempt.
+        ' The builders and the savers only ever set PUT_CANCEL to True, so it must be cleared
+        ' before each save attempt.
         PUT_CANCEL = False
         Drm_Pict_Set()
         Drm_Pict_Set2()
@@ -189,6 +192,7 @@ L1:
 
         Catch ex As Exception
             MsgBox("ドラム画像データが保存できません！(上下)", MsgBoxStyle.Exclamation, "エラー")
+            PUT_CANCEL = True
         End Try
     End Sub
 
@@ -202,6 +206,7 @@ L1:
 
         Catch ex As Exception
             MsgBox("ドラム画像データが保存できません！(左右)", MsgBoxStyle.Exclamation, "エラー")
+            PUT_CANCEL = True
         End Try
     End Sub
 
@@ -321,11 +326,11 @@ L1:
             dx = MsgBox("ドラム画像作成中にエラーが発生しました。(上下)" & vbCrLf & _
             "ドラム数に対応した絵柄がセットされていないか、" & vbCrLf & _
             "または、解像度があっていません！ " & vbCrLf & _
-            "登録を強行しますか？", MsgBoxStyle.Critical, "エラー")
+            "登録を強行しますか？", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "エラー")
             If dx = vbNo Then
                 PUT_CANCEL = True
             End If
-            Me.Close()
+            CloseWhenIdle(Me)
         End Try
 
     End Sub
@@ -397,11 +402,11 @@ L1:
             dx = MsgBox("ドラム画像作成中にエラーが発生しました。(左右)" & vbCrLf & _
              "ドラム数に対応した絵柄がセットされていないか、" & vbCrLf & _
              "または、解像度があっていません！ " & vbCrLf & _
-             "登録を強行しますか？", MsgBoxStyle.Critical, "エラー")
+             "登録を強行しますか？", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "エラー")
             If dx = vbNo Then
                 PUT_CANCEL = True
             End If
-            Me.Close()
+            CloseWhenIdle(Me)
         End Try
     End Sub
 

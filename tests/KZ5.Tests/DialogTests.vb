@@ -166,4 +166,22 @@ Public Class DialogTests
         Assert.False(kzmain.TstTryFlg)
     End Sub
 
+    <Fact>
+    Public Sub Gamset2RegistersNothingWhenAPictureCannotBeReadAndForcingIsRefused()
+        TestData.WriteGame(1, 2, 5, 5, 7, 10)
+        kzmain.GAM_W = 1280 : kzmain.GAM_H = 720
+        kzmain.DrmSizePt = 10 : kzmain.DrmHL = 200
+        For i As Integer = 0 To 5
+            kzmain.PFNM2(i) = TestData.ProgramFile("sample" & (i + 1) & ".bmp")
+        Next
+        kzmain.Gamupd5 = False
+        kzmain.KanriSet()
+        Using dialog As New quasalia_gamset2
+            dialog.Show()
+            kzmain.PFNM2(0) = TestData.ProgramFile("KAKURITU.REC")
+            TestData.AnswerMessageBoxes(Sub() dialog.CmdUpd.PerformClick(), pressFirst:=True, refuse:="エラー")
+        End Using
+        Assert.False(kzmain.Gamupd5)
+    End Sub
+
 End Class

@@ -46,13 +46,23 @@ Friend Module TestData
         Return Path.Combine(My.Application.Info.DirectoryPath, name)
     End Function
 
-    ''' <summary>Runs action, closing every message box that it opens, or pressing its first button (OK, Yes).</summary>
-    Sub AnswerMessageBoxes(ByVal action As Action, Optional ByVal pressFirst As Boolean = False)
+    ''' <summary>
+    ''' Runs action, closing every message box that it opens, or pressing its first button (OK, Yes);
+    ''' a box with the caption refuse gets its last button (No).
+    ''' </summary>
+    Sub AnswerMessageBoxes(ByVal action As Action, Optional ByVal pressFirst As Boolean = False, Optional ByVal refuse As String = Nothing)
         Dim answer As New Timer With {.Interval = 200}
         AddHandler answer.Tick, Sub()
                                     For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                         If Not box.GetType().Name.Contains("MessageBox") Then Continue For
-                                        If pressFirst Then box.Controls.OfType(Of Button)().First().PerformClick() Else box.Close()
+                                        Dim buttons As IEnumerable(Of Button) = box.Controls.OfType(Of Button)()
+                                        If box.Text = refuse Then
+                                            buttons.Last().PerformClick()
+                                        ElseIf pressFirst Then
+                                            buttons.First().PerformClick()
+                                        Else
+                                            box.Close()
+                                        End If
                                     Next
                                 End Sub
         answer.Start()
