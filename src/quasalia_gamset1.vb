@@ -119,6 +119,7 @@ Public Class quasalia_gamset1
         LB11.Text = "ファイル名 : " & PFNM(Gindex)
         LB12.Text = "ファイルサイズ : " & Format(FileLen(PFNM(Gindex)), "#,###") & " Byte"
         ' PIC99 is hidden and AutoSize, so its Width and Height become the image's pixel size.
+        If PIC99.Image IsNot Nothing Then PIC99.Image.Dispose()
         PIC99.Image = Image.FromFile(PFNM(Gindex))
         LB13.Text = "横 : " & PIC99.Width & " dot"
         LB14.Text = "縦 : " & PIC99.Height & " dot"
@@ -143,10 +144,17 @@ Public Class quasalia_gamset1
             .RestoreDirectory = True
 
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                ' On cancel, the path and thumbnail are left as they were.
-                PFNM(Gindex) = ofd.FileName
-                PicBk(Gindex).Image = Image.FromFile(PFNM(Gindex))
-                Gexists(Gindex) = True
+                ' On cancel, or with a file that is no picture, the path and thumbnail are left as
+                ' they were.
+                Try
+                    Dim img As Image = Image.FromFile(ofd.FileName)
+                    If PicBk(Gindex).Image IsNot Nothing Then PicBk(Gindex).Image.Dispose()
+                    PicBk(Gindex).Image = img
+                    PFNM(Gindex) = ofd.FileName
+                    Gexists(Gindex) = True
+                Catch ex As Exception
+                    MsgBox("画像ファイルが選択できません！", MsgBoxStyle.Exclamation, "エラー")
+                End Try
             End If
 
         End With
@@ -195,6 +203,7 @@ SKIP1:
         If ANS <> MsgBoxResult.Yes Then Exit Sub
 
         PFNM(Gindex) = ""
+        If PicBk(Gindex).Image IsNot Nothing Then PicBk(Gindex).Image.Dispose()
         PicBk(Gindex).Image = Nothing
         Gexists(Gindex) = False
 
@@ -211,6 +220,7 @@ SKIP1:
 
         For I = 0 To 15
             PFNM(I) = ""
+            If PicBk(I).Image IsNot Nothing Then PicBk(I).Image.Dispose()
             PicBk(I).Image = Nothing
             Gexists(I) = False
         Next

@@ -126,6 +126,7 @@ Public Class quasalia_gamset2
                 ' The slot's file name is replaced only once its picture has loaded, so a file that
                 ' is no picture leaves the slot as it was.
                 Using img As System.Drawing.Image = System.Drawing.Image.FromFile(fl1.FileName)
+                    If PicBk(Gindex).Image IsNot Nothing Then PicBk(Gindex).Image.Dispose()
                     PicBk(Gindex).Image = New System.Drawing.Bitmap(img)
                 End Using
                 kzmain.PFNM2(Gindex) = fl1.FileName
@@ -227,6 +228,7 @@ L1:
         End If
 
         kzmain.PFNM2(Gindex) = ""
+        If Me.PicBk(Gindex).Image IsNot Nothing Then Me.PicBk(Gindex).Image.Dispose()
         Me.PicBk(Gindex).Image = Nothing
         Gexists(Gindex) = False
         '
@@ -244,6 +246,7 @@ L1:
 
         For i = 0 To 15
             kzmain.PFNM2(i) = ""
+            If Me.PicBk(i).Image IsNot Nothing Then Me.PicBk(i).Image.Dispose()
             Me.PicBk(i).Image = Nothing
             Gexists(i) = False
         Next i
