@@ -761,6 +761,8 @@ ERROR_FG:
             NMX3 = 0
         End If
         Dim Pls As Long
+        ' The drawn box's label flashes over its picture, which MGSet3 shows again when it ends.
+        txts2(NMX).Visible = True
         txts2(NMX).ForeColor = ColorTranslator.FromWin32(FCK1((NMX3 + 6)))
         If SyoriNo = 8 Then
             TMR_BK3.Enabled = False
