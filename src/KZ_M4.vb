@@ -408,7 +408,9 @@ Public Class KZ_M4
         HeSig = GAM_H2
 
         If kzmain.BackGamUse = True Then
-            Me.BackgroundImage = New Bitmap(Image.FromFile(kzmain.BackGamFnm))
+            Using img As Image = Image.FromFile(kzmain.BackGamFnm)
+                Me.BackgroundImage = New Bitmap(img)
+            End Using
         End If
 
         Exit Sub

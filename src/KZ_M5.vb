@@ -517,7 +517,7 @@ Public Class KZ_M5
         PIC1.Top = NTop
 
         PXC1.Top = 0
-        PXC1.Left = -NTop2
+        PXC1.Left = NTop2
 
 
         If RollSpeedCheck = True Then NMX = 0
@@ -3141,7 +3141,7 @@ OUTDO1:
         RDE1 = 1
 
         If x1 < 1 Then
-            RDE1 = 1
+            RDE1 = 2
         ElseIf x1 = GAM_W Then
             RDE1 = 3
         Else

@@ -90,12 +90,14 @@ Public Class k_tr1
         FileClose(FileNum3)
         FileOpen(FileNum3, SfNM, OpenMode.Output)
         ' Rows come from SDATA, not from List1, so the export holds only what LogFileRead
-        ' stored.
-        For I = 1 To DataMax
-            WriteLine(FileNum3, SDATA(I, 1), SDATA(I, 2), SDATA(I, 3), SDATA(I, 4), SDATA(I, 5), SDATA(I, 6))
-        Next
-
-        FileClose(FileNum3)
+        ' stored. The file is closed also when a write fails.
+        Try
+            For I = 1 To DataMax
+                WriteLine(FileNum3, SDATA(I, 1), SDATA(I, 2), SDATA(I, 3), SDATA(I, 4), SDATA(I, 5), SDATA(I, 6))
+            Next
+        Finally
+            FileClose(FileNum3)
+        End Try
     End Sub
 
     '******************************************************************************

@@ -18,7 +18,9 @@ Public Class k_tr4
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             BackGamFnm = openFileDialog1.FileName
             TXT2.Text = BackGamFnm
-            PIC2.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFnm))
+            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(BackGamFnm)
+                PIC2.Image = New Bitmap(img)
+            End Using
         End If
     End Sub
 
@@ -33,7 +35,9 @@ Public Class k_tr4
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             UpGamFnm = openFileDialog1.FileName
             TXT1.Text = UpGamFnm
-            PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(UpGamFnm))
+            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(UpGamFnm)
+                PIC1.Image = New Bitmap(img)
+            End Using
             PICT_CAL1()
         End If
 
@@ -149,7 +153,9 @@ Public Class k_tr4
             TXT1.Text = UpGamFnm
             If UpGamUse = True Then
                 OPA1.Checked = True
-                PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(UpGamFnm))
+                Using img As System.Drawing.Image = System.Drawing.Image.FromFile(UpGamFnm)
+                    PIC1.Image = New Bitmap(img)
+                End Using
                 PICT_CAL1()
             Else
                 OPA2.Checked = True
@@ -158,7 +164,9 @@ Public Class k_tr4
             TXT2.Text = BackGamFnm
             If BackGamUse = True Then
                 OPB1.Checked = True
-                PIC2.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFnm))
+                Using img As System.Drawing.Image = System.Drawing.Image.FromFile(BackGamFnm)
+                    PIC2.Image = New Bitmap(img)
+                End Using
             Else
                 PIC2.BackColor = ColorTranslator.FromWin32(Col_Win1)
                 OPB2.Checked = True
@@ -244,7 +252,9 @@ ERR1:
 
         If OPA1.Checked = True Then
             UpGamUse = True
-            PIC1.Image = New Bitmap(System.Drawing.Image.FromFile(UpGamFnm))
+            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(UpGamFnm)
+                PIC1.Image = New Bitmap(img)
+            End Using
             PICT_CAL1()
         End If
     End Sub
@@ -253,7 +263,9 @@ ERR1:
         On Error Resume Next
         If OPB1.Checked = True Then
             BackGamUse = True
-            PIC2.Image = New Bitmap(System.Drawing.Image.FromFile(BackGamFnm))
+            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(BackGamFnm)
+                PIC2.Image = New Bitmap(img)
+            End Using
             PICT_CAL2()
         End If
     End Sub
@@ -337,6 +349,7 @@ ERR1:
         If BackGamUse = False Then
             B3 = New System.Drawing.SolidBrush(System.Drawing.ColorTranslator.FromWin32(Col_Win1))
             e.Graphics.FillRectangle(B3, 0, 0, PIC2.Width, PIC2.Height)
+            B3.Dispose()
         End If
 
         ' At 100% the drum fills the whole screen, so no outline is drawn.

@@ -442,7 +442,7 @@ Ens002:
             ' Opening in Output mode truncates the log to zero length.
             Call VB.FileSystem.FileOpen(FileNumber:=FileN, FileName:=LogFlName, Mode:=OpenMode.Output, Access:=OpenAccess.Default, Share:=OpenShare.Default, RecordLength:=-1)
             FileClose(FileN)
-            File.Delete(FileN)
+            File.Delete(LogFlName)
         Catch e
             FileClose(FileN)
             STR1 = MsgBox("ログファイルクリアができません！", vbCritical, "エラー")
