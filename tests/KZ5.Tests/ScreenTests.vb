@@ -38,4 +38,31 @@ Public Class ScreenTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Draw3FlashesTheDrawnBoxLabel()
+        kzmain.FrhTime = 1
+        For i As Integer = 0 To 15
+            kzmain.Kcnt3(i) = True
+        Next
+        For i As Integer = 6 To 8
+            kzmain.FCK1(i) = ColorTranslator.ToWin32(Color.Red)
+        Next
+        kzmain.KanriSet()
+        Using draw As New kz_m3
+            Dim seen As Boolean = False
+            Dim watch As New Timer With {.Interval = 50}
+            AddHandler watch.Tick, Sub()
+                                       Dim drawn As Control = draw.Controls.Find("lb" & kz_pub.SDX, True).First()
+                                       If drawn.Visible And drawn.ForeColor.ToArgb() = Color.Red.ToArgb() Then seen = True
+                                   End Sub
+            TestData.AnswerMessageBoxes(Sub()
+                                            draw.Show()
+                                            watch.Start()
+                                            draw.AllControl_MouseDown(draw, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                                        End Sub)
+            watch.Dispose()
+            Assert.True(seen)
+        End Using
+    End Sub
+
 End Class
