@@ -63,7 +63,7 @@ Public Class k_tr1
 
             ' The four leading spaces let Right always take four characters, e.g. "a" becomes "
             ' A", which does not match, so ".CSV" is appended.
-            If UCase(A_string.Right("    " + SfNM.ToUpper, 4)) <> ".CSV" Then
+            If UCase(Strings.Right("    " + SfNM.ToUpper, 4)) <> ".CSV" Then
                 SfNM = SfNM + ".CSV"
             End If
             ' A name that is only the extension means no file name was chosen.

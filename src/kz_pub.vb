@@ -407,8 +407,8 @@ Ens002:
             ' Appends one record. For example, a 1200-byte file with 40-byte records holds 30
             ' records, so record 31 is written.
             RANDUM = FileLen(LogFlName) / (Len(LOGDAT))                                 'LOG記録数の計算
-            LOGDAT.DRX1 = A_string.Right("      " & Str(RANDUM + 1), 5)                          'LOG記録数のセット
-            LOGDAT.DR1 = A_string.Right("  " & Str(SDX + 1), 2)                             'Kind番号のセット
+            LOGDAT.DRX1 = Right("      " & Str(RANDUM + 1), 5)                          'LOG記録数のセット
+            LOGDAT.DR1 = Right("  " & Str(SDX + 1), 2)                             'Kind番号のセット
             LetPtr = "  "
             ' Only 1-Reach and 2-Reach get a tag. Values 3 to 5 from ReachADJ5 are logged blank.
             If StpReachsyu >= 1 Then

@@ -239,7 +239,7 @@ Module kzmain
         Dim buf As String, wk As String
 
         buf = Str(NM)
-        wk = XString.Right(buf, Len(buf) - 1)
+        wk = Right(buf, Len(buf) - 1)
         FNS = wk
         Exit Function
 
@@ -252,7 +252,7 @@ Module kzmain
         Dim buf As String, wk As String
 
         buf = Str(NM)
-        wk = XString.Right(buf, Len(buf) - 1)
+        wk = Right(buf, Len(buf) - 1)
         FNSX = wk
         Exit Function
 
