@@ -10,7 +10,7 @@ Public Class k_tr7_p1
         Me.Close()
     End Sub
 
-    Private Sub S_tr7_p1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub k_tr7_p1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Me.Dispose()
     End Sub
 
@@ -18,7 +18,7 @@ Public Class k_tr7_p1
     ''' Both boxes start with the current code, so OK with no edits passes the match check when that
     ''' code has four or more characters.
     ''' </summary>
-    Private Sub S_tr7_p1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub k_tr7_p1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             TX1.Text = kzmain.CzCode
             TX2.Text = kzmain.CzCode

@@ -68,7 +68,7 @@ Partial Class k_tr7_p2
         Me.TX1.Size = New System.Drawing.Size(174, 19)
         Me.TX1.TabIndex = 47
         '
-        'S_tr7_p2
+        'k_tr7_p2
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -80,7 +80,7 @@ Partial Class k_tr7_p2
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "S_tr7_p2"
+        Me.Name = "k_tr7_p2"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -29,14 +29,14 @@ Public Class kz_m2
     Dim pics1(16) As PictureBox
     Dim txts2(16) As Label
 
-    Private Sub kmain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub kz_m2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Stops any playing sound, since the draw sounds are started outside this form's timers.
         SndSTP()
         Me.Dispose()
 
     End Sub
 
-    Private Sub main2_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub kz_m2_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim ANS As Long
 
         If e.KeyCode = Keys.Escape Then
@@ -90,7 +90,7 @@ Public Class kz_m2
     End Sub
 
 
-    Private Sub kmain_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub kz_m2_Load(sender As Object, e As System.EventArgs) Handles Me.Load
 
         kzmain.TyuSyu = 2
 

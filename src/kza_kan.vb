@@ -1,9 +1,9 @@
 Public Class kza_kan
-	Private Sub bin_kan_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+	Private Sub kza_kan_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 		Me.Dispose()
 	End Sub
 
-	Private Sub bin_kan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub kza_kan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Try
 			KanriRead()
 

@@ -4,7 +4,7 @@ Public Class kzc_gam
     ''' Disposes the form on close, even when it was shown with ShowDialog, so an instance cannot be
     ''' shown again after closing.
     ''' </summary>
-    Private Sub bin_col_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub kzc_gam_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dispose()
     End Sub
 
