@@ -331,7 +331,7 @@ Public Class KZ_M1
     End Sub
 
     Private Sub GAMEN_SET()
-        On Error GoTo Hell
+        On Error GoTo ErrorHandler
 
         Me.Left = 0
         Me.Top = 0
@@ -407,7 +407,7 @@ Public Class KZ_M1
 
 
         Exit Sub
-Hell:
+ErrorHandler:
         Dim Pos As Long
         Pos = MsgBox("画面の設定ができませんでした！" & vbCrLf & "設定-画面(フォントなど)を再確認してください。", MsgBoxStyle.Critical, "状態")
     End Sub

@@ -335,7 +335,7 @@ Public Class KZ_M5
 
             Next
             ' RollCall 0 stores the calibrated speeds through KanriSet. RollCall 1 copies them
-            ' into KZE504_frs's labels and sliders instead.
+            ' into kze504_frs's labels and sliders instead.
             If RollCall = 0 Then
                 ret = MsgBox("ドラム回転スピードを設定しました。", vbInformation, "起動時設定")
                 KanriSet()
@@ -343,19 +343,19 @@ Public Class KZ_M5
             End If
             If RollCall = 1 Then
                 ret = MsgBox("ドラム回転スピードを設定しました。", vbInformation, "自動設定")
-                KZE504_frs.LBN1.Text = GInt5
-                KZE504_frs.LBN2.Text = GReach5
-                KZE504_frs.LBN3.Text = GReach6
-                KZE504_frs.TR1.Value = GInt5
-                KZE504_frs.TR2.Value = GReach5
-                KZE504_frs.TR3.Value = GReach6
+                kze504_frs.LBN1.Text = GInt5
+                kze504_frs.LBN2.Text = GReach5
+                kze504_frs.LBN3.Text = GReach6
+                kze504_frs.TR1.Value = GInt5
+                kze504_frs.TR2.Value = GReach5
+                kze504_frs.TR3.Value = GReach6
 
-                KZE504_frs.LBN10.Text = GInt7
-                KZE504_frs.LBN11.Text = GReach7
-                KZE504_frs.LBN12.Text = GReach8
-                KZE504_frs.TR10.Value = GInt7
-                KZE504_frs.TR11.Value = GReach7
-                KZE504_frs.TR12.Value = GReach8
+                kze504_frs.LBN10.Text = GInt7
+                kze504_frs.LBN11.Text = GReach7
+                kze504_frs.LBN12.Text = GReach8
+                kze504_frs.TR10.Value = GInt7
+                kze504_frs.TR11.Value = GReach7
+                kze504_frs.TR12.Value = GReach8
 
             End If
 

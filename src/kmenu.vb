@@ -137,7 +137,7 @@ err1:
     kzd301_gam.ShowDialog()
   End Sub
   Private Sub MN102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MN102.Click
-    KZ_M2.ShowDialog()
+    kz_m2.ShowDialog()
   End Sub
   Private Sub MN103_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MN103.Click
     Dim Rc As Long
@@ -148,7 +148,7 @@ err1:
                   "抽選3の画像を再登録してください。", MsgBoxStyle.Exclamation, "注意")
       Exit Sub
     End If
-    KZ_M3.ShowDialog()
+    kz_m3.ShowDialog()
   End Sub
   Private Sub MN106_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MN106.Click
     Ata_hyo.ShowDialog()
