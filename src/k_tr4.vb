@@ -236,7 +236,7 @@ Public Class k_tr4
                           mes4, MsgBoxStyle.Information, "リールの作成")
 
             画面変更 = True
-            quasalia_gamset2.ShowDialog()
+            kzd402_gamset.ShowDialog()
         End If
 
         Wtmp = MsgBox("登録しました。", MsgBoxStyle.Information, "状態")

@@ -114,15 +114,15 @@ err1:
     kzd403_frs.ShowDialog()
   End Sub
   Private Sub MN502_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MN502.Click
-    quasalia_gamset1.ShowDialog()
+    kzd302_gamset.ShowDialog()
   End Sub
   Private Sub MN602_Click(sender As System.Object, e As System.EventArgs) Handles MN602.Click
     OpSyu = 4
-    quasalia_gamset2.ShowDialog()
+    kzd402_gamset.ShowDialog()
   End Sub
   Private Sub MN702_Click(sender As System.Object, e As System.EventArgs) Handles MN702.Click
     OpSyu = 5
-    quasalia_gamset2.ShowDialog()
+    kzd402_gamset.ShowDialog()
   End Sub
   Private Sub MN501_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MN501.Click
     OpSyu = 3

@@ -46,7 +46,7 @@ WAV_ERR:
             KanriSet()
             ii = MsgBox("解像度が変わりました。" & vbCrLf & "ドラムデータの解像度を画面に合わせます。", MsgBoxStyle.Information, "解像度変更")
 
-            quasalia_gamset2.ShowDialog()
+            kzd402_gamset.ShowDialog()
             ii = MsgBox("ソフトウェアを再起動してください。", MsgBoxStyle.Information, "解像度変更")
             End
         End If

@@ -1299,7 +1299,7 @@ DATAREAD:
         KanriSet()
 
         ans = MsgBox("抽選画像を作成をします！", MsgBoxStyle.Information, "ドラム画像設定")
-        quasalia_gamset2.ShowDialog()
+        kzd402_gamset.ShowDialog()
 
         ans = MsgBox("ドラム回転スピードを設定します。", MsgBoxStyle.Information, "ドラム回転設定")
         RollSpeedCheck = True

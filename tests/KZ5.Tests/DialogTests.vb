@@ -176,7 +176,7 @@ Public Class DialogTests
         Next
         kzmain.Gamupd5 = False
         kzmain.KanriSet()
-        Using dialog As New quasalia_gamset2
+        Using dialog As New kzd402_gamset
             dialog.Show()
             kzmain.PFNM2(0) = TestData.ProgramFile("KAKURITU.REC")
             TestData.AnswerMessageBoxes(Sub() dialog.CmdUpd.PerformClick(), pressFirst:=True, refuse:="エラー")

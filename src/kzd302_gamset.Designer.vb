@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class quasalia_gamset1
+Partial Class kzd302_gamset
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -604,7 +604,7 @@ Partial Class quasalia_gamset1
         Me.Label20.TabIndex = 55
         Me.Label20.Text = "NO-16"
         '
-        'quasalia_gamset1
+        'kzd302_gamset
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -651,7 +651,7 @@ Partial Class quasalia_gamset1
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "quasalia_gamset1"
+        Me.Name = "kzd302_gamset"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class quasalia_gamset2
+Partial Class kzd402_gamset
     Inherits System.Windows.Forms.Form
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
@@ -629,7 +629,7 @@ Partial Class quasalia_gamset2
         Me.Label20.TabIndex = 79
         Me.Label20.Text = "NO-16"
         '
-        'quasalia_gamset2
+        'kzd402_gamset
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -677,7 +677,7 @@ Partial Class quasalia_gamset2
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "quasalia_gamset2"
+        Me.Name = "kzd402_gamset"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -1,5 +1,5 @@
 Option Explicit On
-Public Class quasalia_gamset2
+Public Class kzd402_gamset
     Private SELPIC As Integer   '1-16
     Private RE_START As Boolean
     Private Gindex As Short
@@ -413,12 +413,12 @@ L1:
         End Try
     End Sub
 
-    Private Sub quasalia_gamset2_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub kzd402_gamset_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' The form disposes itself on close, so a new instance is needed to show it again.
         Me.Dispose()
     End Sub
 
-    Private Sub quasalia_gamset2_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub kzd402_gamset_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Me.DoubleBuffered = True      ' Disable Flash（削除不可）
         Dim CtlName As String
@@ -461,7 +461,7 @@ L1:
 
     End Sub
 
-    Private Sub quasalia_gamset2_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub kzd402_gamset_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
         Dim a As Long
 

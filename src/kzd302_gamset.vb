@@ -1,4 +1,4 @@
-Public Class quasalia_gamset1
+Public Class kzd302_gamset
 
     Dim SELPIC As Integer
     Dim RE_START As Boolean
@@ -227,13 +227,13 @@ SKIP1:
 
     End Sub
 
-    Private Sub quasalia_gamset1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub kzd302_gamset_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         Me.Dispose()
 
     End Sub
 
-    Private Sub quasalia_gamset1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub kzd302_gamset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim CtrlName As String
         Dim tmep1 As Short
