@@ -39,8 +39,8 @@ WAV_ERR:
         画面変更 = False
 
         ' Indices 0 and 1 give the primary screen width and height in pixels.
-        If BS_GAM_W <> GetSystemMetrics(0) Then 画面変更 = True
-        If BS_GAM_H <> GetSystemMetrics(1) Then 画面変更 = True
+        If BS_GAM_W <> GetSystemMetrics(SM_CXSCREEN) Then 画面変更 = True
+        If BS_GAM_H <> GetSystemMetrics(SM_CYSCREEN) Then 画面変更 = True
 
         If 画面変更 = True Then
             KanriSet()

@@ -743,8 +743,8 @@ KANRIREAD:
         ' Index 0 and 1 are the primary screen width and height in pixels. BS_GAM_W and BS_GAM_H
         ' are overwritten with them on every save, so the saved base size is always the screen in
         ' use at save time, not the value that was loaded.
-        GAM_W = GetSystemMetrics(0)
-        GAM_H = GetSystemMetrics(1)
+        GAM_W = GetSystemMetrics(SM_CXSCREEN)
+        GAM_H = GetSystemMetrics(SM_CYSCREEN)
 
         BS_GAM_W = GAM_W
         BS_GAM_H = GAM_H
@@ -1252,8 +1252,8 @@ DATAREAD:
             PI_HT2(I) = 4860
         Next
 
-        GAM_W = GetSystemMetrics(0)
-        GAM_H = GetSystemMetrics(1)
+        GAM_W = GetSystemMetrics(SM_CXSCREEN)
+        GAM_H = GetSystemMetrics(SM_CYSCREEN)
 
         BS_GAM_W = GAM_W
         BS_GAM_H = GAM_H
