@@ -1828,7 +1828,7 @@ ERR1:
     Private Sub GamemSet_AtaTxt()
         Dim Pic1W As Long
         Dim Pic1H As Long
-        Dim Wtye1 As Integer
+        Dim I As Integer
         Dim HTT1 As Integer
         Dim FIX_S As Integer
         Dim FT_MIN As Integer
@@ -1855,11 +1855,11 @@ ERR1:
         ' For each prize text, the font grows from 50 in steps of 20 until the auto-sized label
         ' reaches the frame height or width, then keeps 20 less, the last size that fitted. A
         ' first hit at 190 stores 170 in PreFTSIZE.
-        For Wtye1 = 0 To Kind - 1
-            LB1.Text = Kcnt1(Wtye1)
+        For I = 0 To Kind - 1
+            LB1.Text = Kcnt1(I)
             '数字へのアドレスを結合した上で文字を選ぶ
 
-            For Wtye2 As Integer = 50 To 800 Step 20
+            For PtSize As Integer = 50 To 800 Step 20
 
                 If IsDBNull(LB1.Text) = True Then
                     LB1.Text = "*"
@@ -1870,14 +1870,14 @@ ERR1:
 
                 End If
 
-                LB1.Font = New Font(LB1.Font.FontFamily, Wtye2, LB1.Font.Style)
+                LB1.Font = New Font(LB1.Font.FontFamily, PtSize, LB1.Font.Style)
 
                 If LB1.Height >= Pic1H Then
-                    FT_MIN = Wtye2 - HTT1
+                    FT_MIN = PtSize - HTT1
                     Exit For
 
                 ElseIf LB1.Width >= Pic1W Then
-                    FT_MIN = Wtye2 - HTT1
+                    FT_MIN = PtSize - HTT1
                     Exit For
 
                 End If
@@ -1886,7 +1886,7 @@ ERR1:
 
             LB1.Font = New Font(LB1.Font.FontFamily, FT_MIN, LB1.Font.Style)
 
-            PreFTSIZE(Wtye1) = FT_MIN
+            PreFTSIZE(I) = FT_MIN
 
         Next
 

@@ -8,22 +8,21 @@ Public Class kzd302_gamset
 
     Private Sub GamSet()
 
-        Dim AAA As Single
         Dim X1 As Long, Y1 As Long
         Dim X2 As Long, Y2 As Long
 
-        Dim tmep1 As Short
+        Dim I As Short
         Dim sgosu As Short
 
         sgosu = Kind - 1
 
         ' Only the first Kind slots are loaded; the rest stay empty with Gexists False.
-        For tmep1 = 0 To sgosu
-            If System.IO.File.Exists(PFNM(tmep1)) Then
-                PicBk(tmep1).Image = Image.FromFile(PFNM(tmep1))
-                Gexists(tmep1) = True
+        For I = 0 To sgosu
+            If System.IO.File.Exists(PFNM(I)) Then
+                PicBk(I).Image = Image.FromFile(PFNM(I))
+                Gexists(I) = True
             Else
-                Gexists(tmep1) = False
+                Gexists(I) = False
             End If
         Next
 
@@ -41,32 +40,27 @@ Public Class kzd302_gamset
             Case 4
                 X2 = Int(X1 / 2) - 10
                 Y2 = Int(Y1 / 2) - 10
-                AAA = X2 / Y2
             Case 6
                 X2 = Int(X1 / 3) - 8
                 Y2 = Int(Y1 / 2) - 8
-                AAA = X2 / Y2
             Case 9
                 X2 = Int(X1 / 3) - 8
                 Y2 = Int(Y1 / 3) - 8
-                AAA = X2 / Y2
             Case 12
                 X2 = Int(X1 / 4) - 5
                 Y2 = Int(Y1 / 3) - 5
-                AAA = X2 / Y2
             Case 16
                 X2 = Int(X1 / 4) - 5
                 Y2 = Int(Y1 / 4) - 5
-                AAA = X2 / Y2
         End Select
 
 
         Rxx = X2 : Ryy = Y2
 
-        For tmep1 = 0 To 15
+        For I = 0 To 15
             ' Each thumbnail keeps its width and takes the aspect of one display cell. With
             ' 1920×1080 and GmType 4, the cell is 950×530, so height = 120 × 530 / 950 ≈ 67.
-            PicBk(tmep1).Height = PicBk(0).Width * (Y2 / X2)
+            PicBk(I).Height = PicBk(0).Width * (Y2 / X2)
         Next
 
         LB1.Text = "表示画像サイズ : " & Str(Rxx) & " ×" & Str(Ryy) & " dot"
@@ -236,7 +230,7 @@ SKIP1:
     Private Sub kzd302_gamset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim CtrlName As String
-        Dim tmep1 As Short
+        Dim I As Short
 
         ' Kind, PFNM, GmType and GAM_W/GAM_H must be loaded before GamSet runs.
         KanriRead()
@@ -244,17 +238,17 @@ SKIP1:
         GazouReadFlg = False
         DataRead()
 
-        For tmep1 = 0 To 15
-            CtrlName = "Pic" & CStr(tmep1)
+        For I = 0 To 15
+            CtrlName = "Pic" & CStr(I)
             ' The name key matches the designer's "PIC0" to "PIC15" because ControlCollection
             ' looks up names without regard to case. All sixteen must stay direct children of the
             ' form, not of GroupBox1.
-            PicBk(tmep1) = CType(Me.Controls(CtrlName), PictureBox)
-            Gexists(tmep1) = False
+            PicBk(I) = CType(Me.Controls(CtrlName), PictureBox)
+            Gexists(I) = False
         Next
 
-        For tmep1 = 0 To 15
-            AddHandler PicBk(tmep1).MouseClick, AddressOf PicBk_MouseClick
+        For I = 0 To 15
+            AddHandler PicBk(I).MouseClick, AddressOf PicBk_MouseClick
         Next
 
         LX1.Text = Str(Kind)
