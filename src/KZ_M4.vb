@@ -408,9 +408,7 @@ Public Class KZ_M4
         HeSig = GAM_H2
 
         If kzmain.BackGamUse = True Then
-            Using img As Image = Image.FromFile(kzmain.BackGamFnm)
-                Me.BackgroundImage = New Bitmap(img)
-            End Using
+            Me.BackgroundImage = kzmain.PictureCopy(kzmain.BackGamFnm)
         End If
 
         Exit Sub

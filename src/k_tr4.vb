@@ -18,9 +18,7 @@ Public Class k_tr4
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             BackGamFnm = openFileDialog1.FileName
             TXT2.Text = BackGamFnm
-            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(BackGamFnm)
-                PIC2.Image = New Bitmap(img)
-            End Using
+            PIC2.Image = PictureCopy(BackGamFnm)
         End If
     End Sub
 
@@ -35,9 +33,7 @@ Public Class k_tr4
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             UpGamFnm = openFileDialog1.FileName
             TXT1.Text = UpGamFnm
-            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(UpGamFnm)
-                PIC1.Image = New Bitmap(img)
-            End Using
+            PIC1.Image = PictureCopy(UpGamFnm)
             PICT_CAL1()
         End If
 
@@ -153,9 +149,7 @@ Public Class k_tr4
             TXT1.Text = UpGamFnm
             If UpGamUse = True Then
                 OPA1.Checked = True
-                Using img As System.Drawing.Image = System.Drawing.Image.FromFile(UpGamFnm)
-                    PIC1.Image = New Bitmap(img)
-                End Using
+                PIC1.Image = PictureCopy(UpGamFnm)
                 PICT_CAL1()
             Else
                 OPA2.Checked = True
@@ -164,9 +158,7 @@ Public Class k_tr4
             TXT2.Text = BackGamFnm
             If BackGamUse = True Then
                 OPB1.Checked = True
-                Using img As System.Drawing.Image = System.Drawing.Image.FromFile(BackGamFnm)
-                    PIC2.Image = New Bitmap(img)
-                End Using
+                PIC2.Image = PictureCopy(BackGamFnm)
             Else
                 PIC2.BackColor = ColorTranslator.FromWin32(Col_Win1)
                 OPB2.Checked = True
@@ -252,9 +244,7 @@ ERR1:
 
         If OPA1.Checked = True Then
             UpGamUse = True
-            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(UpGamFnm)
-                PIC1.Image = New Bitmap(img)
-            End Using
+            PIC1.Image = PictureCopy(UpGamFnm)
             PICT_CAL1()
         End If
     End Sub
@@ -263,9 +253,7 @@ ERR1:
         On Error Resume Next
         If OPB1.Checked = True Then
             BackGamUse = True
-            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(BackGamFnm)
-                PIC2.Image = New Bitmap(img)
-            End Using
+            PIC2.Image = PictureCopy(BackGamFnm)
             PICT_CAL2()
         End If
     End Sub

@@ -353,9 +353,7 @@ On Error GoTo Err1
       Me.Left = CInt((GAM_W - Me.Width) / 2)
       Me.Top = CInt((GAM_H - Me.Height) / 2)
 
-      Using img As Image = Image.FromFile(UpGamFnm)
-        PIC1.Image = New Bitmap(img)
-      End Using
+      PIC1.Image = PictureCopy(UpGamFnm)
 
       ' The labels are hidden so they do not draw over the custom image.
       LB8.Visible = False : LB3.Visible = False

@@ -125,10 +125,9 @@ Public Class kzd402_gamset
             If fl1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' The slot's file name is replaced only once its picture has loaded, so a file that
                 ' is no picture leaves the slot as it was.
-                Using img As System.Drawing.Image = System.Drawing.Image.FromFile(fl1.FileName)
-                    If PicBk(Gindex).Image IsNot Nothing Then PicBk(Gindex).Image.Dispose()
-                    PicBk(Gindex).Image = New System.Drawing.Bitmap(img)
-                End Using
+                Dim bmp As Bitmap = kzmain.PictureCopy(fl1.FileName)
+                If PicBk(Gindex).Image IsNot Nothing Then PicBk(Gindex).Image.Dispose()
+                PicBk(Gindex).Image = bmp
                 kzmain.PFNM2(Gindex) = fl1.FileName
                 Gexists(Gindex) = True
             End If

@@ -440,6 +440,15 @@ Module kzmain
     End Sub
 
     ''' <summary>
+    ''' A copy of the picture in the file, which leaves the file free once the copy is made.
+    ''' </summary>
+    Public Function PictureCopy(ByVal FileName As String) As Bitmap
+        Using img As Image = Image.FromFile(FileName)
+            Return New Bitmap(img)
+        End Using
+    End Function
+
+    ''' <summary>
     ''' Asks before clearing CntiStp; nothing happens if it is already False.
     ''' </summary>
     Public Sub CntiChange()
